@@ -529,6 +529,28 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Swaps the colours of the selected tile (bA) and the clicked neighbour (bB); each Tag keeps
+    ''' the home colour of its place. Only a player's move (cShaffle 1) counts in cSinc and checks
+    ''' whether every tile is back on its home colour.
+    ''' </summary>
+    Private Sub CheckC(bA As Button, bB As Button)
+        Dim cColor As Color
+        cColor = bA.BackColor
+        bA.BackColor = bB.BackColor
+        bB.BackColor = cColor
+        bA.ForeColor = Color.Black
+        If cShaffle = 1 Then
+            cSinc = cSinc + 1
+            For inx = 1 To 32
+                If Controls("Button" & inx).BackColor.Name <> Controls("Button" & inx).Tag Then
+                    Exit Sub
+                End If
+            Next
+            ToolStripStatusLabel1.Text = "完成！！ " & cSinc & "手"
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Makes one random move. It picks a tile and a direction and derives the neighbour iCD. It
     ''' then calls iCD's click handler with cIndex already set to the picked tile, so that handler
     ''' takes its pairing branch. sender and e are passed through unchanged.
