@@ -53,6 +53,12 @@ Public Class BoardTests
         Return CType(board.Controls("Button" & number), Button)
     End Function
 
+    Private Shared Sub Click(board As Form1, ParamArray numbers As Integer())
+        For Each number In numbers
+            Tile(board, number).PerformClick()
+        Next
+    End Sub
+
     Private Shared Function Colours(board As Form1) As String()
         Return Enumerable.Range(1, 32).Select(Function(n) Tile(board, n).BackColor.Name).ToArray()
     End Function
@@ -91,9 +97,9 @@ Public Class BoardTests
     <Fact>
     Public Sub SecondClickOnTileDeselectsIt()
         Dim board = StartedBoard()
-        Tile(board, 8).PerformClick()
+        Click(board, 8)
         Assert.Equal(Color.White, Tile(board, 8).ForeColor)
-        Tile(board, 8).PerformClick()
+        Click(board, 8)
         Assert.Equal(Color.Black, Tile(board, 8).ForeColor)
     End Sub
 
@@ -113,23 +119,21 @@ Public Class BoardTests
             Assert.All(Home.Distinct(), Sub(c) Assert.Equal(8, after.Count(Function(a) a = c)))
             Assert.NotEqual(Home, after)
             Assert.Equal("スタート！！", Status(board))
-            Tile(board, 1).PerformClick()
+            Click(board, 1)
             Assert.Equal(Color.White, Tile(board, 1).ForeColor)
-            Tile(board, 1).PerformClick()
+            Click(board, 1)
         Next
     End Sub
 
     <Fact>
     Public Sub NeighboursSwapAndOthersDoNot()
         Dim board = StartedBoard()
-        Tile(board, 4).PerformClick()
-        Tile(board, 5).PerformClick()
+        Click(board, 4, 5)
         Assert.Equal(Color.Blue, Tile(board, 4).BackColor)
         Assert.Equal(Color.Red, Tile(board, 5).BackColor)
         Assert.Equal(Color.Black, Tile(board, 4).ForeColor)
         Assert.Equal(Color.Black.ToArgb(), Tile(board, 5).ForeColor.ToArgb())
-        Tile(board, 4).PerformClick()
-        Tile(board, 6).PerformClick()
+        Click(board, 4, 6)
         Assert.Equal(Color.Blue, Tile(board, 4).BackColor)
         Assert.Equal(Color.Blue, Tile(board, 6).BackColor)
         Assert.Equal(Color.White, Tile(board, 4).ForeColor)
@@ -138,11 +142,9 @@ Public Class BoardTests
     <Fact>
     Public Sub SolvedBoardReportsPlayerMoves()
         Dim board = StartedBoard()
-        Tile(board, 4).PerformClick()
-        Tile(board, 5).PerformClick()
+        Click(board, 4, 5)
         Assert.Equal("", Status(board))
-        Tile(board, 4).PerformClick()
-        Tile(board, 5).PerformClick()
+        Click(board, 4, 5)
         Assert.Equal("完成！！ 2手", Status(board))
     End Sub
 End Class
