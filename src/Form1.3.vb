@@ -574,9 +574,13 @@ Partial Public Class Form1
             Select Case iRandom
                 Case 0
                     Select Case cIndex
-                        ' Direction 0 steps back 6. Tiles 1 to 6 are excluded, so iCD is at least
-                        ' 1. For example, tile 29 gives iCD 23, whose handler accepts 29.
+                        ' Direction 0 steps up one row: back 6, or back 4 where the row beside the
+                        ' hole holds four tiles. Tiles 1 to 6 are excluded, so iCD is at least 1.
+                        ' For example, tile 29 gives iCD 23, whose handler accepts 29.
                         Case 1, 2, 3, 4, 5, 6, 23, 24
+                        Case 15 To 22
+                            iCD = cIndex - 4
+                            iLoop = 0
                         Case Else
                             iCD = cIndex - 6
                             iLoop = 0
@@ -592,9 +596,13 @@ Partial Public Class Form1
                     End Select
                 Case 2
                     Select Case cIndex
-                        ' Direction 2 steps forward 6. Excluding 27 to 32 keeps iCD at 32 or less;
-                        ' for example, 23 gives 29.
+                        ' Direction 2 steps down one row: forward 6, or forward 4 where the row
+                        ' beside the hole holds four tiles. Excluding 27 to 32 keeps iCD at 32 or
+                        ' less; for example, 23 gives 29.
                         Case 9, 10, 27, 28, 29, 30, 31, 32
+                        Case 11 To 18
+                            iCD = cIndex + 4
+                            iLoop = 0
                         Case Else
                             iCD = cIndex + 6
                             iLoop = 0

@@ -123,6 +123,8 @@ Public Class BoardTests
             Assert.Equal(Color.White, Tile(board, 1).ForeColor)
             Click(board, 1)
         Next
+        Dim topHalf = Colours(board).Take(16).OrderBy(Function(c) c)
+        Assert.NotEqual(Home.Take(16).OrderBy(Function(c) c), topHalf)
     End Sub
 
     <Fact>
