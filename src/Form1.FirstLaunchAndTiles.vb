@@ -1,7 +1,3 @@
-Imports System.Drawing.Imaging
-Imports System.Windows.Forms
-
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

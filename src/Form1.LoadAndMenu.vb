@@ -2,8 +2,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim aaa As String
-        aaa = ESTARTF()
+        Call ESTARTF()
         Call INI()
     End Sub
 #Region "メニュー"

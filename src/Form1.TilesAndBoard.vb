@@ -569,8 +569,8 @@ Partial Public Class Form1
             Randomize()
             ' Rnd is in [0,1), so Int(Rnd() * 4) gives 0 to 3 and the tile expression gives 1 to
             ' 32.
-            iRandom = CType(Int(Rnd() * 4), Integer)
-            cIndex = CType(Int(Rnd() * 32) + 1, Integer)
+            iRandom = Int(Rnd() * 4)
+            cIndex = Int(Rnd() * 32) + 1
             Select Case iRandom
                 Case 0
                     Select Case cIndex
