@@ -48,25 +48,25 @@ L0:
     ''' <summary>
     ''' Every tile handler follows the same protocol. cIndex 99 means no tile is selected. Clicking
     ''' a free tile selects it and whitens its text. Clicking the selected tile again deselects it.
-    ''' Clicking a listed neighbour clears the selection and calls CheckC with (selected, clicked).
+    ''' Clicking a listed neighbour clears the selection and calls SwapAndCheck with (selected, clicked).
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Any cIndex value with no Case, meaning a non-adjacent tile, does nothing, so the current
         ' selection stays active.
         Select Case cIndex
             Case 1
-                ' cIndex is reset before CheckC runs in every branch, so each pair of clicks uses
+                ' cIndex is reset before SwapAndCheck runs in every branch, so each pair of clicks uses
                 ' the selection only once.
                 cIndex = 99
                 Button1.ForeColor = Color.Black
             Case 2
                 cIndex = 99
                 ' Argument order is always (previously selected tile, tile just clicked); for
-                ' example, cIndex = 2 followed by a click here calls CheckC(Button2, Button1).
-                CheckC(Button2, Button1)
+                ' example, cIndex = 2 followed by a click here calls SwapAndCheck(Button2, Button1).
+                SwapAndCheck(Button2, Button1)
             Case 7
                 cIndex = 99
-                CheckC(Button7, Button1)
+                SwapAndCheck(Button7, Button1)
             ' Only this branch starts a selection, so a second click must come from the same tile
             ' or a listed neighbour.
             Case 99
@@ -79,16 +79,16 @@ L0:
         Select Case cIndex
             Case 1
                 cIndex = 99
-                CheckC(Button1, Button2)
+                SwapAndCheck(Button1, Button2)
             Case 2
                 cIndex = 99
                 Button2.ForeColor = Color.Black
             Case 3
                 cIndex = 99
-                CheckC(Button3, Button2)
+                SwapAndCheck(Button3, Button2)
             Case 8
                 cIndex = 99
-                CheckC(Button8, Button2)
+                SwapAndCheck(Button8, Button2)
             Case 99
                 cIndex = 2
                 Button2.ForeColor = Color.White
@@ -99,16 +99,16 @@ L0:
         Select Case cIndex
             Case 2
                 cIndex = 99
-                CheckC(Button2, Button3)
+                SwapAndCheck(Button2, Button3)
             Case 3
                 cIndex = 99
                 Button3.ForeColor = Color.Black
             Case 4
                 cIndex = 99
-                CheckC(Button4, Button3)
+                SwapAndCheck(Button4, Button3)
             Case 9
                 cIndex = 99
-                CheckC(Button9, Button3)
+                SwapAndCheck(Button9, Button3)
             Case 99
                 cIndex = 3
                 Button3.ForeColor = Color.White
@@ -119,16 +119,16 @@ L0:
         Select Case cIndex
             Case 3
                 cIndex = 99
-                CheckC(Button3, Button4)
+                SwapAndCheck(Button3, Button4)
             Case 4
                 cIndex = 99
                 Button4.ForeColor = Color.Black
             Case 5
                 cIndex = 99
-                CheckC(Button5, Button4)
+                SwapAndCheck(Button5, Button4)
             Case 10
                 cIndex = 99
-                CheckC(Button10, Button4)
+                SwapAndCheck(Button10, Button4)
             Case 99
                 cIndex = 4
                 Button4.ForeColor = Color.White
@@ -139,16 +139,16 @@ L0:
         Select Case cIndex
             Case 4
                 cIndex = 99
-                CheckC(Button4, Button5)
+                SwapAndCheck(Button4, Button5)
             Case 5
                 cIndex = 99
                 Button5.ForeColor = Color.Black
             Case 6
                 cIndex = 99
-                CheckC(Button6, Button5)
+                SwapAndCheck(Button6, Button5)
             Case 11
                 cIndex = 99
-                CheckC(Button11, Button5)
+                SwapAndCheck(Button11, Button5)
             Case 99
                 cIndex = 5
                 Button5.ForeColor = Color.White
@@ -163,13 +163,13 @@ L0:
         Select Case cIndex
             Case 5
                 cIndex = 99
-                CheckC(Button5, Button6)
+                SwapAndCheck(Button5, Button6)
             Case 6
                 cIndex = 99
                 Button6.ForeColor = Color.Black
             Case 12
                 cIndex = 99
-                CheckC(Button12, Button6)
+                SwapAndCheck(Button12, Button6)
             Case 99
                 cIndex = 6
                 Button6.ForeColor = Color.White
@@ -184,16 +184,16 @@ L0:
         Select Case cIndex
             Case 1
                 cIndex = 99
-                CheckC(Button1, Button7)
+                SwapAndCheck(Button1, Button7)
             Case 7
                 cIndex = 99
                 Button7.ForeColor = Color.Black
             Case 8
                 cIndex = 99
-                CheckC(Button8, Button7)
+                SwapAndCheck(Button8, Button7)
             Case 13
                 cIndex = 99
-                CheckC(Button13, Button7)
+                SwapAndCheck(Button13, Button7)
             Case 99
                 cIndex = 7
                 Button7.ForeColor = Color.White
@@ -204,19 +204,19 @@ L0:
         Select Case cIndex
             Case 2
                 cIndex = 99
-                CheckC(Button2, Button8)
+                SwapAndCheck(Button2, Button8)
             Case 7
                 cIndex = 99
-                CheckC(Button7, Button8)
+                SwapAndCheck(Button7, Button8)
             Case 8
                 cIndex = 99
                 Button8.ForeColor = Color.Black
             Case 9
                 cIndex = 99
-                CheckC(Button9, Button8)
+                SwapAndCheck(Button9, Button8)
             Case 14
                 cIndex = 99
-                CheckC(Button14, Button8)
+                SwapAndCheck(Button14, Button8)
             Case 99
                 cIndex = 8
                 Button8.ForeColor = Color.White
@@ -231,16 +231,16 @@ L0:
         Select Case cIndex
             Case 3
                 cIndex = 99
-                CheckC(Button3, Button9)
+                SwapAndCheck(Button3, Button9)
             Case 8
                 cIndex = 99
-                CheckC(Button8, Button9)
+                SwapAndCheck(Button8, Button9)
             Case 9
                 cIndex = 99
                 Button9.ForeColor = Color.Black
             Case 10
                 cIndex = 99
-                CheckC(Button10, Button9)
+                SwapAndCheck(Button10, Button9)
             Case 99
                 cIndex = 9
                 Button9.ForeColor = Color.White
@@ -251,16 +251,16 @@ L0:
         Select Case cIndex
             Case 4
                 cIndex = 99
-                CheckC(Button4, Button10)
+                SwapAndCheck(Button4, Button10)
             Case 9
                 cIndex = 99
-                CheckC(Button9, Button10)
+                SwapAndCheck(Button9, Button10)
             Case 10
                 cIndex = 99
                 Button10.ForeColor = Color.Black
             Case 11
                 cIndex = 99
-                CheckC(Button11, Button10)
+                SwapAndCheck(Button11, Button10)
             Case 99
                 cIndex = 10
                 Button10.ForeColor = Color.White
@@ -271,21 +271,21 @@ L0:
         Select Case cIndex
             Case 5
                 cIndex = 99
-                CheckC(Button5, Button11)
+                SwapAndCheck(Button5, Button11)
             Case 10
                 cIndex = 99
-                CheckC(Button10, Button11)
+                SwapAndCheck(Button10, Button11)
             Case 11
                 cIndex = 99
                 Button11.ForeColor = Color.Black
             Case 12
                 cIndex = 99
-                CheckC(Button12, Button11)
+                SwapAndCheck(Button12, Button11)
             ' In this handler, the tile below Button11 is Button15 rather than Button17, so rows
             ' below this point are not six tiles wide.
             Case 15
                 cIndex = 99
-                CheckC(Button15, Button11)
+                SwapAndCheck(Button15, Button11)
             Case 99
                 cIndex = 11
                 Button11.ForeColor = Color.White
@@ -300,16 +300,16 @@ L0:
         Select Case cIndex
             Case 6
                 cIndex = 99
-                CheckC(Button6, Button12)
+                SwapAndCheck(Button6, Button12)
             Case 11
                 cIndex = 99
-                CheckC(Button11, Button12)
+                SwapAndCheck(Button11, Button12)
             Case 12
                 cIndex = 99
                 Button12.ForeColor = Color.Black
             Case 16
                 cIndex = 99
-                CheckC(Button16, Button12)
+                SwapAndCheck(Button16, Button12)
             Case 99
                 cIndex = 12
                 Button12.ForeColor = Color.White
@@ -321,16 +321,16 @@ L0:
         Select Case cIndex
             Case 7
                 cIndex = 99
-                CheckC(Button7, Button13)
+                SwapAndCheck(Button7, Button13)
             Case 13
                 cIndex = 99
                 Button13.ForeColor = Color.Black
             Case 14
                 cIndex = 99
-                CheckC(Button14, Button13)
+                SwapAndCheck(Button14, Button13)
             Case 17
                 cIndex = 99
-                CheckC(Button17, Button13)
+                SwapAndCheck(Button17, Button13)
             Case 99
                 cIndex = 13
                 Button13.ForeColor = Color.White
@@ -343,16 +343,16 @@ L0:
         Select Case cIndex
             Case 8
                 cIndex = 99
-                CheckC(Button8, Button14)
+                SwapAndCheck(Button8, Button14)
             Case 13
                 cIndex = 99
-                CheckC(Button13, Button14)
+                SwapAndCheck(Button13, Button14)
             Case 14
                 cIndex = 99
                 Button14.ForeColor = Color.Black
             Case 18
                 cIndex = 99
-                CheckC(Button18, Button14)
+                SwapAndCheck(Button18, Button14)
             Case 99
                 cIndex = 14
                 Button14.ForeColor = Color.White
@@ -363,16 +363,16 @@ L0:
         Select Case cIndex
             Case 11
                 cIndex = 99
-                CheckC(Button11, Button15)
+                SwapAndCheck(Button11, Button15)
             Case 15
                 cIndex = 99
                 Button15.ForeColor = Color.Black
             Case 16
                 cIndex = 99
-                CheckC(Button16, Button15)
+                SwapAndCheck(Button16, Button15)
             Case 19
                 cIndex = 99
-                CheckC(Button19, Button15)
+                SwapAndCheck(Button19, Button15)
             Case 99
                 cIndex = 15
                 Button15.ForeColor = Color.White
@@ -385,16 +385,16 @@ L0:
         Select Case cIndex
             Case 12
                 cIndex = 99
-                CheckC(Button12, Button16)
+                SwapAndCheck(Button12, Button16)
             Case 15
                 cIndex = 99
-                CheckC(Button15, Button16)
+                SwapAndCheck(Button15, Button16)
             Case 16
                 cIndex = 99
                 Button16.ForeColor = Color.Black
             Case 20
                 cIndex = 99
-                CheckC(Button20, Button16)
+                SwapAndCheck(Button20, Button16)
             Case 99
                 cIndex = 16
                 Button16.ForeColor = Color.White
@@ -407,16 +407,16 @@ L0:
         Select Case cIndex
             Case 13
                 cIndex = 99
-                CheckC(Button13, Button17)
+                SwapAndCheck(Button13, Button17)
             Case 17
                 cIndex = 99
                 Button17.ForeColor = Color.Black
             Case 18
                 cIndex = 99
-                CheckC(Button18, Button17)
+                SwapAndCheck(Button18, Button17)
             Case 21
                 cIndex = 99
-                CheckC(Button21, Button17)
+                SwapAndCheck(Button21, Button17)
             Case 99
                 cIndex = 17
                 Button17.ForeColor = Color.White

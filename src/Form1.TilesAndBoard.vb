@@ -5,21 +5,21 @@ Partial Public Class Form1
     ''' <summary>
     ''' Selection logic for tile 18, repeated in each handler below. With nothing selected (99), a
     ''' click selects this tile and turns its text white. A second click on it deselects it and
-    ''' restores black text. If the selected tile is 14, 17 or 22, the pair goes to CheckC with the
+    ''' restores black text. If the selected tile is 14, 17 or 22, the pair goes to SwapAndCheck with the
     ''' earlier tile first. Any other selection leaves the state as it is, so the click is ignored.
     ''' </summary>
     Private Sub Button18_Click(sender As Object, e As EventArgs) Handles Button18.Click
         Select Case cIndex
             '２ターン目に押下
             Case 14
-                ' The selection is cleared before CheckC, so the next click starts a fresh pick
-                ' even if CheckC raises an error.
+                ' The selection is cleared before SwapAndCheck, so the next click starts a fresh pick
+                ' even if SwapAndCheck raises an error.
                 cIndex = 99
-                CheckC(Button14, Button18)
+                SwapAndCheck(Button14, Button18)
             '１手目（下のボタン）に押下
             Case 17
                 cIndex = 99
-                CheckC(Button17, Button18)
+                SwapAndCheck(Button17, Button18)
             '１手目
             Case 18
                 cIndex = 99
@@ -27,7 +27,7 @@ Partial Public Class Form1
             '２手目（右のボタン）に押下
             Case 22
                 cIndex = 99
-                CheckC(Button22, Button18)
+                SwapAndCheck(Button22, Button18)
             '２ターン目完了
             Case 99
                 cIndex = 18
@@ -48,7 +48,7 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 15
                 cIndex = 99
-                CheckC(Button15, Button19)
+                SwapAndCheck(Button15, Button19)
             '１手目
             Case 19
                 cIndex = 99
@@ -56,12 +56,12 @@ Partial Public Class Form1
             '２手目
             Case 20
                 cIndex = 99
-                CheckC(Button20, Button19)
+                SwapAndCheck(Button20, Button19)
 
             '３手目
             Case 25
                 cIndex = 99
-                CheckC(Button25, Button19)
+                SwapAndCheck(Button25, Button19)
 
             '２ターン目完了
             Case 99
@@ -79,12 +79,12 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 16
                 cIndex = 99
-                CheckC(Button16, Button20)
+                SwapAndCheck(Button16, Button20)
 
             '１手目
             Case 19
                 cIndex = 99
-                CheckC(Button19, Button20)
+                SwapAndCheck(Button19, Button20)
 
             '２手目
             Case 20
@@ -94,7 +94,7 @@ Partial Public Class Form1
             '３手目
             Case 26
                 cIndex = 99
-                CheckC(Button26, Button20)
+                SwapAndCheck(Button26, Button20)
 
             '２ターン目完了
             Case 99
@@ -113,7 +113,7 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 17
                 cIndex = 99
-                CheckC(Button17, Button21)
+                SwapAndCheck(Button17, Button21)
             '１手目
             Case 21
                 cIndex = 99
@@ -121,11 +121,11 @@ Partial Public Class Form1
             '２手目
             Case 22
                 cIndex = 99
-                CheckC(Button22, Button21)
+                SwapAndCheck(Button22, Button21)
             '３手目
             Case 27
                 cIndex = 99
-                CheckC(Button27, Button21)
+                SwapAndCheck(Button27, Button21)
             '２ターン目完了
             Case 99
                 cIndex = 21
@@ -142,11 +142,11 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 18
                 cIndex = 99
-                CheckC(Button18, Button22)
+                SwapAndCheck(Button18, Button22)
             '１手目
             Case 21
                 cIndex = 99
-                CheckC(Button21, Button22)
+                SwapAndCheck(Button21, Button22)
             '２手目
             Case 22
                 cIndex = 99
@@ -154,11 +154,11 @@ Partial Public Class Form1
             '３手目
             Case 23
                 cIndex = 99
-                CheckC(Button23, Button22)
+                SwapAndCheck(Button23, Button22)
             '２ターン目完了,４手目
             Case 28
                 cIndex = 99
-                CheckC(Button28, Button22)
+                SwapAndCheck(Button28, Button22)
             Case 99
                 cIndex = 22
                 Button22.ForeColor = Color.White
@@ -175,7 +175,7 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 22
                 cIndex = 99
-                CheckC(Button22, Button23)
+                SwapAndCheck(Button22, Button23)
             '１手目
             Case 23
                 cIndex = 99
@@ -183,12 +183,12 @@ Partial Public Class Form1
             '２手目
             Case 24
                 cIndex = 99
-                CheckC(Button24, Button23)
+                SwapAndCheck(Button24, Button23)
 
             '３手目
             Case 29
                 cIndex = 99
-                CheckC(Button29, Button23)
+                SwapAndCheck(Button29, Button23)
 
             '２ターン目完了
             Case 99
@@ -206,7 +206,7 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 23
                 cIndex = 99
-                CheckC(Button23, Button24)
+                SwapAndCheck(Button23, Button24)
             '１手目
             Case 24
                 cIndex = 99
@@ -214,11 +214,11 @@ Partial Public Class Form1
             '２手目
             Case 25
                 cIndex = 99
-                CheckC(Button25, Button24)
+                SwapAndCheck(Button25, Button24)
             '３手目
             Case 30
                 cIndex = 99
-                CheckC(Button30, Button24)
+                SwapAndCheck(Button30, Button24)
             '２ターン目完了
             Case 99
                 cIndex = 24
@@ -235,11 +235,11 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 19
                 cIndex = 99
-                CheckC(Button19, Button25)
+                SwapAndCheck(Button19, Button25)
             '１手目
             Case 24
                 cIndex = 99
-                CheckC(Button24, Button25)
+                SwapAndCheck(Button24, Button25)
             '２手目
             Case 25
                 cIndex = 99
@@ -247,11 +247,11 @@ Partial Public Class Form1
             '３手目
             Case 26
                 cIndex = 99
-                CheckC(Button26, Button25)
+                SwapAndCheck(Button26, Button25)
             '２ターン目完了
             Case 31
                 cIndex = 99
-                CheckC(Button31, Button25)
+                SwapAndCheck(Button31, Button25)
             Case 99
                 cIndex = 25
                 Button25.ForeColor = Color.White
@@ -267,11 +267,11 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 20
                 cIndex = 99
-                CheckC(Button20, Button26)
+                SwapAndCheck(Button20, Button26)
             '１手目
             Case 25
                 cIndex = 99
-                CheckC(Button25, Button26)
+                SwapAndCheck(Button25, Button26)
             '２手目
             Case 26
                 cIndex = 99
@@ -280,7 +280,7 @@ Partial Public Class Form1
             '２ターン目完了
             Case 32
                 cIndex = 99
-                CheckC(Button32, Button26)
+                SwapAndCheck(Button32, Button26)
             Case 99
                 cIndex = 26
                 Button26.ForeColor = Color.White
@@ -296,7 +296,7 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 21
                 cIndex = 99
-                CheckC(Button21, Button27)
+                SwapAndCheck(Button21, Button27)
             '１手目
             Case 27
                 cIndex = 99
@@ -304,7 +304,7 @@ Partial Public Class Form1
             '２手目
             Case 28
                 cIndex = 99
-                CheckC(Button28, Button27)
+                SwapAndCheck(Button28, Button27)
             Case 99
                 cIndex = 27
                 Button27.ForeColor = Color.White
@@ -320,11 +320,11 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 22
                 cIndex = 99
-                CheckC(Button22, Button28)
+                SwapAndCheck(Button22, Button28)
             '１手目
             Case 27
                 cIndex = 99
-                CheckC(Button27, Button28)
+                SwapAndCheck(Button27, Button28)
             '２手目
             Case 28
                 cIndex = 99
@@ -332,7 +332,7 @@ Partial Public Class Form1
             '３手目
             Case 29
                 cIndex = 99
-                CheckC(Button29, Button28)
+                SwapAndCheck(Button29, Button28)
             Case 99
                 cIndex = 28
                 Button28.ForeColor = Color.White
@@ -348,11 +348,11 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 23
                 cIndex = 99
-                CheckC(Button23, Button29)
+                SwapAndCheck(Button23, Button29)
             '１手目
             Case 28
                 cIndex = 99
-                CheckC(Button28, Button29)
+                SwapAndCheck(Button28, Button29)
             '２手目
             Case 29
                 cIndex = 99
@@ -360,7 +360,7 @@ Partial Public Class Form1
             '３手目
             Case 30
                 cIndex = 99
-                CheckC(Button30, Button29)
+                SwapAndCheck(Button30, Button29)
             Case 99
                 cIndex = 29
                 Button29.ForeColor = Color.White
@@ -376,11 +376,11 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 24
                 cIndex = 99
-                CheckC(Button24, Button30)
+                SwapAndCheck(Button24, Button30)
             '１手目
             Case 29
                 cIndex = 99
-                CheckC(Button29, Button30)
+                SwapAndCheck(Button29, Button30)
             '２手目
             Case 30
                 cIndex = 99
@@ -388,7 +388,7 @@ Partial Public Class Form1
             '３手目
             Case 31
                 cIndex = 99
-                CheckC(Button31, Button30)
+                SwapAndCheck(Button31, Button30)
             Case 99
                 cIndex = 30
                 Button30.ForeColor = Color.White
@@ -404,11 +404,11 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 25
                 cIndex = 99
-                CheckC(Button25, Button31)
+                SwapAndCheck(Button25, Button31)
             '１手目
             Case 30
                 cIndex = 99
-                CheckC(Button30, Button31)
+                SwapAndCheck(Button30, Button31)
             '２手目
             Case 31
                 cIndex = 99
@@ -416,7 +416,7 @@ Partial Public Class Form1
             '３手目
             Case 32
                 cIndex = 99
-                CheckC(Button32, Button31)
+                SwapAndCheck(Button32, Button31)
             Case 99
                 cIndex = 31
                 Button31.ForeColor = Color.White
@@ -432,11 +432,11 @@ Partial Public Class Form1
             '２ターン目に押下
             Case 26
                 cIndex = 99
-                CheckC(Button26, Button32)
+                SwapAndCheck(Button26, Button32)
             '１手目
             Case 31
                 cIndex = 99
-                CheckC(Button31, Button32)
+                SwapAndCheck(Button31, Button32)
             '２手目
             Case 32
                 cIndex = 99
@@ -533,7 +533,7 @@ Partial Public Class Form1
     ''' the home colour of its place. Only a player's move (cShaffle 1) counts in cSinc and checks
     ''' whether every tile is back on its home colour.
     ''' </summary>
-    Private Sub CheckC(bA As Button, bB As Button)
+    Private Sub SwapAndCheck(bA As Button, bB As Button)
         Dim cColor As Color
         cColor = bA.BackColor
         bA.BackColor = bB.BackColor
