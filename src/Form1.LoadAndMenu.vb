@@ -12,11 +12,11 @@ Partial Public Class Form1
     End Sub
     Private Sub 回混ぜるToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles 回混ぜるToolStripMenuItem.Click
         スタートToolStripMenuItem_Click(sender, e)
-        ' Zeroed before the loop, so each shuffle run starts from the same cSinc.
-        cSinc = 0
+        ' Zeroed before the loop, so each shuffle run starts from the same cMoves.
+        cMoves = 0
         ' 0 To 99 is inclusive: 100 shuffles. The other commands use 199 and 299.
         For inx = 0 To 99
-            Call ShaffleA(sender, e)
+            Call ShuffleOnce(sender, e)
         Next
         ' Stays 99 whatever the shuffle count; the 200- and 300-shuffle commands set the same
         ' value.
@@ -25,9 +25,9 @@ Partial Public Class Form1
 
     Private Sub 回混ぜるToolStripMenuItem1_Click_1(sender As Object, e As EventArgs) Handles 回混ぜるToolStripMenuItem1.Click
         スタートToolStripMenuItem_Click(sender, e)
-        cSinc = 0
+        cMoves = 0
         For inx = 0 To 199
-            Call ShaffleA(sender, e)
+            Call ShuffleOnce(sender, e)
         Next
         cIndex = 99
 
@@ -35,9 +35,9 @@ Partial Public Class Form1
 
     Private Sub 回混ぜるToolStripMenuItem2_Click_1(sender As Object, e As EventArgs) Handles 回混ぜるToolStripMenuItem2.Click
         スタートToolStripMenuItem_Click(sender, e)
-        cSinc = 0
+        cMoves = 0
         For inx = 0 To 299
-            Call ShaffleA(sender, e)
+            Call ShuffleOnce(sender, e)
         Next
         cIndex = 99
 

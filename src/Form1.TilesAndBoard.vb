@@ -449,14 +449,14 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Resets to the starting board: no selection (99), cShaffle 1, cSinc 0 and empty status text.
+    ''' Resets to the starting board: no selection (99), cPlayerMove 1, cMoves 0 and empty status text.
     ''' Each Tag names the same colour as that button's BackColor. The two lists below are kept in
     ''' step by hand and must match tile by tile.
     ''' </summary>
     Private Sub INI()
-        cShaffle = 1
+        cPlayerMove = 1
         cIndex = 99
-        cSinc = 0
+        cMoves = 0
         '過去の結果初期化
         ToolStripStatusLabel1.Text = ""
         ' Eight tiles of each colour. Red is 1 to 4 and 7 to 10. Blue is 5, 6, 11, 12, 15, 16, 19
@@ -530,7 +530,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Swaps the colours of the selected tile (bA) and the clicked neighbour (bB); each Tag keeps
-    ''' the home colour of its place. Only a player's move (cShaffle 1) counts in cSinc and checks
+    ''' the home colour of its place. Only a player's move (cPlayerMove 1) counts in cMoves and checks
     ''' whether every tile is back on its home colour.
     ''' </summary>
     Private Sub SwapAndCheck(bA As Button, bB As Button)
@@ -539,88 +539,88 @@ Partial Public Class Form1
         bA.BackColor = bB.BackColor
         bB.BackColor = cColor
         bA.ForeColor = Color.Black
-        If cShaffle = 1 Then
-            cSinc = cSinc + 1
+        If cPlayerMove = 1 Then
+            cMoves = cMoves + 1
             For inx = 1 To 32
                 If Controls("Button" & inx).BackColor.Name <> Controls("Button" & inx).Tag Then
                     Exit Sub
                 End If
             Next
-            ToolStripStatusLabel1.Text = "完成！！ " & cSinc & "手"
+            ToolStripStatusLabel1.Text = "完成！！ " & cMoves & "手"
         End If
     End Sub
 
     ''' <summary>
-    ''' Makes one random move. It picks a tile and a direction and derives the neighbour iCD. It
-    ''' then calls iCD's click handler with cIndex already set to the picked tile, so that handler
+    ''' Makes one random move. It picks a tile and a direction and derives iNeighbour. It then
+    ''' calls iNeighbour's click handler with cIndex already set to the picked tile, so that handler
     ''' takes its pairing branch. sender and e are passed through unchanged.
     ''' </summary>
-    Private Sub ShaffleA(sender As Object, e As EventArgs)
-        Dim iRandom As Integer
+    Private Sub ShuffleOnce(sender As Object, e As EventArgs)
+        Dim iDirection As Integer
 
-        Dim iCD As Integer
-        iCD = 99
+        Dim iNeighbour As Integer
+        iNeighbour = 99
         ' Held at 0 for the whole forced click and restored to 1 at the end.
-        cShaffle = 0
+        cPlayerMove = 0
         Dim iLoop As Integer = 1
-        ' Retries until a tile and direction give a neighbour. The loop exits only after iCD is
+        ' Retries until a tile and direction give a neighbour. The loop exits only after iNeighbour is
         ' assigned, so 99 never reaches the dispatch below.
         Do
             Randomize()
             ' Rnd is in [0,1), so Int(Rnd() * 4) gives 0 to 3 and the tile expression gives 1 to
             ' 32.
-            iRandom = Int(Rnd() * 4)
+            iDirection = Int(Rnd() * 4)
             cIndex = Int(Rnd() * 32) + 1
-            Select Case iRandom
+            Select Case iDirection
                 Case 0
                     Select Case cIndex
                         ' Direction 0 steps up one row: back 6, or back 4 where the row beside the
-                        ' hole holds four tiles. Tiles 1 to 6 are excluded, so iCD is at least 1.
-                        ' For example, tile 29 gives iCD 23, whose handler accepts 29.
+                        ' hole holds four tiles. Tiles 1 to 6 are excluded, so iNeighbour is at least 1.
+                        ' For example, tile 29 gives iNeighbour 23, whose handler accepts 29.
                         Case 1, 2, 3, 4, 5, 6, 23, 24
                         Case 15 To 22
-                            iCD = cIndex - 4
+                            iNeighbour = cIndex - 4
                             iLoop = 0
                         Case Else
-                            iCD = cIndex - 6
+                            iNeighbour = cIndex - 6
                             iLoop = 0
                     End Select
 
                 Case 1
                     Select Case cIndex
-                        ' Direction 1 steps back 1. Excluding tile 1 keeps iCD at 1 or more.
+                        ' Direction 1 steps back 1. Excluding tile 1 keeps iNeighbour at 1 or more.
                         Case 1, 7, 13, 15, 17, 19, 21, 27
                         Case Else
-                            iCD = cIndex - 1
+                            iNeighbour = cIndex - 1
                             iLoop = 0
                     End Select
                 Case 2
                     Select Case cIndex
                         ' Direction 2 steps down one row: forward 6, or forward 4 where the row
-                        ' beside the hole holds four tiles. Excluding 27 to 32 keeps iCD at 32 or
+                        ' beside the hole holds four tiles. Excluding 27 to 32 keeps iNeighbour at 32 or
                         ' less; for example, 23 gives 29.
                         Case 9, 10, 27, 28, 29, 30, 31, 32
                         Case 11 To 18
-                            iCD = cIndex + 4
+                            iNeighbour = cIndex + 4
                             iLoop = 0
                         Case Else
-                            iCD = cIndex + 6
+                            iNeighbour = cIndex + 6
                             iLoop = 0
                     End Select
                 Case 3
                     Select Case cIndex
-                        ' Direction 3 steps forward 1. Excluding 32 keeps iCD within 32.
+                        ' Direction 3 steps forward 1. Excluding 32 keeps iNeighbour within 32.
                         Case 6, 12, 14, 16, 18, 20, 26, 32
                         Case Else
-                            iCD = cIndex + 1
+                            iNeighbour = cIndex + 1
                             iLoop = 0
                     End Select
             End Select
         Loop While iLoop <> 0
-        ' iCD is always 1 to 32 here, so exactly one case runs. The handler is the neighbour's and
+        ' iNeighbour is always 1 to 32 here, so exactly one case runs. The handler is the neighbour's and
         ' cIndex holds the picked tile, so the call acts like selecting the picked tile and then
         ' clicking its neighbour.
-        Select Case iCD
+        Select Case iNeighbour
             Case 1
                 Button1_Click(sender, e)
             Case 2
@@ -687,7 +687,7 @@ Partial Public Class Form1
                 Button32_Click(sender, e)
 
         End Select
-        cShaffle = 1
+        cPlayerMove = 1
     End Sub
 
 End Class

@@ -32,8 +32,8 @@ Partial Class Form1
     Friend WithEvents Button32 As System.Windows.Forms.Button
 
     Dim cIndex As Integer
-    Dim cShaffle As Integer = 1
-    Dim cSinc As Integer
+    Dim cPlayerMove As Integer = 1
+    Dim cMoves As Integer
 
     ''' <summary>
     ''' InitializeComponent creates and places every control, so nothing may use the buttons or
